@@ -47,7 +47,8 @@ Public Class frmBookReturn
         If ConnStr_Start.UserKind = OwerKind.Taff Then
             Select Case cbFindKind.SelectedIndex
                 Case 0
-
+                    ' 本用户 ignores the ID box; clear it so that a return uses the staff member's own ID.
+                    txtUserID.Text = ""
                 Case 1
                     If txtUserID.Text.Trim = "" Then
                         MsgBox("您未输入查找的用户的ID号，请重新输入", MsgBoxStyle.Exclamation, "错误")
