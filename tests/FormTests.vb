@@ -173,7 +173,6 @@ Public Class FormTests
         Assert.Empty(form.lsBook.Items)
         form.btnReturn.PerformClick()
         Assert.Equal({"还书成功！", "未选择图书，请选择你要归还的图书"}, Messages)
-        '工作人员的ID框中留有用户ID时，按本用户查找后归还的是自己的借阅
         Forms.frmBookReturn = Nothing
         form = OpenReturn(OwerKind.Taff, "T001")
         '查找后改了ID框再归还，没有借阅被删除时书目仍为借出
@@ -182,6 +181,7 @@ Public Class FormTests
         form.lsBook.Items(0).Selected = True
         form.btnReturn.PerformClick()
         Assert.Equal("借出", Station("1005"))
+        '工作人员的ID框中留有用户ID时，按本用户查找后归还的是自己的借阅
         Assert.Equal({"T001/1005"}, FindLoans(form, 0, "U001"))
         form.lsBook.Items(0).Selected = True
         form.btnReturn.PerformClick()
