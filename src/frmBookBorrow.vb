@@ -19,7 +19,7 @@ Public Class frmBookBorrow
             '工作人员输入用户ID时为该读者借书
             If Not txtUserID.Text.Trim = "" Then
                 strUser = txtUserID.Text.Trim
-                flag = 1
+                flag = OwerKind.User
             End If
         End If
         Try

@@ -10,8 +10,8 @@ Public Class frmBookReturn
         If ConnStr_Start.UserKind = OwerKind.Taff Then
             If Not txtUserID.Text.Trim = "" Then
                 strUser = txtUserID.Text.Trim
-                ' Staff acting for a typed user ID pass flag 1 instead of their own user kind.
-                flag = 1
+                ' Staff acting for a typed user ID pass the reader's kind instead of their own.
+                flag = OwerKind.User
             End If
         End If
         If lsBook.SelectedItems.Count <= 0 Then
@@ -21,7 +21,7 @@ Public Class frmBookReturn
         Dim index As Integer = lsBook.SelectedItems(0).Index
         ' This text must match the combo box item exactly.
         If cbFindKind.Text.Trim = "权限内所有用户" Then
-            flag = 1
+            flag = OwerKind.User
             ' In the all-users list each row can belong to a different borrower, so the user ID
             ' comes from column 1 of the chosen row and overrides any typed ID.
             strUser = lsBook.Items(index).SubItems(1).Text.Trim
@@ -55,7 +55,7 @@ Public Class frmBookReturn
                         Return
                     End If
                     str = txtUserID.Text.Trim
-                    Intflag = 1
+                    Intflag = OwerKind.User
                 Case 2
                     ' Admin passes "All" and other staff pass "AllUser" to SelectBookBorrow in
                     ' place of a user ID.
