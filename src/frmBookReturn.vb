@@ -40,7 +40,7 @@ Public Class frmBookReturn
     End Sub
 
     Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind.Click
-        Dim tb As New DataTable
+        Dim tb As DataTable
         Dim str As String = UserStr
         Dim Intflag As Integer = ConnStr_Start.UserKind
         lsBook.Items.Clear()
@@ -78,26 +78,17 @@ Public Class frmBookReturn
                 Return
             End If
             Dim dtv As New DataView(tb)
-            Dim i As Integer = tb.Rows.Count
             For Each dr As DataRowView In dtv
                 Dim item As Windows.Forms.ListViewItem
 
-                Dim Strtemp As String
-
                 ' FieldStr must keep the same order as columStr, since the return handler reads
                 ' subitems 1 and 2 by position.
-                Strtemp = dr(FieldStr(0)).ToString
-                item = New Windows.Forms.ListViewItem(Strtemp)
-                Strtemp = dr(FieldStr(1)).ToString
-                item.SubItems.Add(Strtemp)
-                Strtemp = dr(FieldStr(2)).ToString
-                item.SubItems.Add(Strtemp)
-                Strtemp = dr(FieldStr(3)).ToString
-                item.SubItems.Add(Strtemp)
-                Strtemp = dr(FieldStr(4)).ToString
-                item.SubItems.Add(Strtemp)
-                Strtemp = dr(FieldStr(5)).ToString
-                item.SubItems.Add(Strtemp)
+                item = New Windows.Forms.ListViewItem(dr(FieldStr(0)).ToString)
+                item.SubItems.Add(dr(FieldStr(1)).ToString)
+                item.SubItems.Add(dr(FieldStr(2)).ToString)
+                item.SubItems.Add(dr(FieldStr(3)).ToString)
+                item.SubItems.Add(dr(FieldStr(4)).ToString)
+                item.SubItems.Add(dr(FieldStr(5)).ToString)
                 lsBook.Items.Add(item)
             Next
         End If

@@ -70,9 +70,7 @@ Public Class frmBookSelect
         BandData()
     End Sub
     Public Sub BandData()    '这个是窗口用于查找的函数  
-        Dim book As New DataTable
-
-        book = ConnStr_Start.Book.SelectBook(SelectKind, FindText)
+        Dim book As DataTable = ConnStr_Start.Book.SelectBook(SelectKind, FindText)
 
         ' With no rows, the grid keeps its earlier data in normal mode, but Borrow is disabled.
         If book.Rows.Count > 0 Then
