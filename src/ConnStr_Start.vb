@@ -8,9 +8,9 @@ Public Enum FindKind
     BookSuper
 End Enum
 
-'用户类型：Taff为工作人员，User为读者，与tbUser.kind的值一致
+'用户类型：Staff为工作人员，User为读者，与tbUser.kind的值一致
 Public Enum OwerKind
-    Taff = 0
+    Staff = 0
     User = 1
 End Enum
 
@@ -25,7 +25,7 @@ Module ConnStr_Start
     Public ConnStr As String = "Data Source=" & DBFile
     Public Book As New DBBook
     Public UserKind As OwerKind
-    Public Taff As New UserInfo
+    Public Staff As New UserInfo
     Public User As New UserInfo
 
     ''' <summary>
@@ -41,8 +41,8 @@ Module ConnStr_Start
             Exit Sub
         End If
         UserKind = tb.Rows(0)("kind")
-        If UserKind = OwerKind.Taff Then
-            Taff.UserID = UserID
+        If UserKind = OwerKind.Staff Then
+            Staff.UserID = UserID
         Else
             User.UserID = UserID
         End If

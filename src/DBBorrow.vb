@@ -7,9 +7,9 @@ Module DBBorrow
     ''' </summary>
     Public Function SelectBookBorrow(ByVal UserID As String, ByVal flag As Integer) As DataTable
         Dim WhereStr As String = " where b.userid=@p0"
-        If flag = OwerKind.Taff And UserID = "All" Then
+        If flag = OwerKind.Staff And UserID = "All" Then
             WhereStr = ""
-        ElseIf flag = OwerKind.Taff And UserID = "AllUser" Then
+        ElseIf flag = OwerKind.Staff And UserID = "AllUser" Then
             WhereStr = " where u.kind=@p1"
         End If
         Return RunSql(SelectStr & WhereStr & " order by b.borrowtime", UserID, OwerKind.User)

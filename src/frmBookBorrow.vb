@@ -14,8 +14,8 @@ Public Class frmBookBorrow
     Private Sub btnBorrow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBorrow.Click
         Dim strUser As String = ConnStr_Start.User.UserID
         Dim flag As Integer = ConnStr_Start.UserKind
-        If ConnStr_Start.UserKind = OwerKind.Taff Then
-            strUser = ConnStr_Start.Taff.UserID
+        If ConnStr_Start.UserKind = OwerKind.Staff Then
+            strUser = ConnStr_Start.Staff.UserID
             '工作人员输入用户ID时为该读者借书
             If Not txtUserID.Text.Trim = "" Then
                 strUser = txtUserID.Text.Trim

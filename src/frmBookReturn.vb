@@ -7,7 +7,7 @@ Public Class frmBookReturn
     Private Sub btnReturn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReturn.Click
         Dim strUser As String = UserStr
         Dim flag As Integer = ConnStr_Start.UserKind
-        If ConnStr_Start.UserKind = OwerKind.Taff Then
+        If ConnStr_Start.UserKind = OwerKind.Staff Then
             If Not txtUserID.Text.Trim = "" Then
                 strUser = txtUserID.Text.Trim
                 ' Staff acting for a typed user ID pass the reader's kind instead of their own.
@@ -44,7 +44,7 @@ Public Class frmBookReturn
         Dim str As String = UserStr
         Dim Intflag As Integer = ConnStr_Start.UserKind
         lsBook.Items.Clear()
-        If ConnStr_Start.UserKind = OwerKind.Taff Then
+        If ConnStr_Start.UserKind = OwerKind.Staff Then
             Select Case cbFindKind.SelectedIndex
                 Case 0
                     ' 本用户 ignores the ID box; clear it so that a return uses the staff member's own ID.
@@ -59,7 +59,7 @@ Public Class frmBookReturn
                 Case 2
                     ' Admin passes "All" and other staff pass "AllUser" to SelectBookBorrow in
                     ' place of a user ID.
-                    If ConnStr_Start.Taff.UserID = "Admin" Then
+                    If ConnStr_Start.Staff.UserID = "Admin" Then
                         str = "All"
                     Else
                         str = "AllUser"
@@ -97,11 +97,11 @@ Public Class frmBookReturn
     End Sub
 
     Private Sub frmBookReturn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If ConnStr_Start.UserKind = OwerKind.Taff Then
+        If ConnStr_Start.UserKind = OwerKind.Staff Then
             ' Staff start in single-user mode; setting this raises SelectedIndexChanged, which
             ' enables the ID box.
             cbFindKind.SelectedIndex = 1
-            UserStr = ConnStr_Start.Taff.UserID
+            UserStr = ConnStr_Start.Staff.UserID
         Else
 
             lbID.Visible = False

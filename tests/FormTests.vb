@@ -36,7 +36,7 @@ Public Class FormTests
 
     Private Sub SignIn(ByVal kind As OwerKind, ByVal UserID As String)
         ConnStr_Start.UserKind = kind
-        If kind = OwerKind.Taff Then ConnStr_Start.Taff.UserID = UserID Else ConnStr_Start.User.UserID = UserID
+        If kind = OwerKind.Staff Then ConnStr_Start.Staff.UserID = UserID Else ConnStr_Start.User.UserID = UserID
         Forms.frmMain.Show()
     End Sub
 
@@ -120,7 +120,7 @@ Public Class FormTests
 
     <Fact>
     Public Sub Borrow_ForReaderRecordsLoanAndSearchShowsLent()
-        Dim form As frmBookSelect = OpenSelect(OwerKind.Taff, "Admin")
+        Dim form As frmBookSelect = OpenSelect(OwerKind.Staff, "Admin")
         Find(form, "书目ID", "1003")
         Dim borrowForm As frmBookBorrow = Borrow(form, "1003")
         Assert.False(form.Visible)
@@ -134,7 +134,7 @@ Public Class FormTests
 
     <Fact>
     Public Sub Borrow_RefusesNoRowLentBookAndUnknownUser()
-        Dim form As frmBookSelect = OpenSelect(OwerKind.Taff, "Admin")
+        Dim form As frmBookSelect = OpenSelect(OwerKind.Staff, "Admin")
         Find(form, "所有书目", "")
         form.dgviewBook.ClearSelection()
         form.btnBorrow.PerformClick()
@@ -154,7 +154,7 @@ Public Class FormTests
     Public Sub FindLoans_ReaderSeesOwnAndStaffFindsSingleUser()
         Assert.Equal({"U001/1002"}, FindLoans(OpenReturn(OwerKind.User, "U001"), 0, ""))
         Forms.frmBookReturn = Nothing
-        Dim form As frmBookReturn = OpenReturn(OwerKind.Taff, "T001")
+        Dim form As frmBookReturn = OpenReturn(OwerKind.Staff, "T001")
         Assert.Empty(FindLoans(form, 1, ""))
         Assert.Equal({"U001/1002"}, FindLoans(form, 1, "U001"))
         Assert.Equal({"T001/1005"}, FindLoans(form, 0, ""))
@@ -174,7 +174,7 @@ Public Class FormTests
         form.btnReturn.PerformClick()
         Assert.Equal({"还书成功！", "未选择图书，请选择你要归还的图书"}, Messages)
         Forms.frmBookReturn = Nothing
-        form = OpenReturn(OwerKind.Taff, "T001")
+        form = OpenReturn(OwerKind.Staff, "T001")
         '查找后改了ID框再归还，没有借阅被删除时书目仍为借出
         FindLoans(form, 1, "T001")
         form.txtUserID.Text = "U002"
@@ -190,9 +190,9 @@ Public Class FormTests
 
     <Fact>
     Public Sub AllUsers_AdminSeesEveryLoanOtherStaffOnlyReaders()
-        Assert.Equal({"U001/1002"}, FindLoans(OpenReturn(OwerKind.Taff, "T001"), 2, ""))
+        Assert.Equal({"U001/1002"}, FindLoans(OpenReturn(OwerKind.Staff, "T001"), 2, ""))
         Forms.frmBookReturn = Nothing
-        Dim form As frmBookReturn = OpenReturn(OwerKind.Taff, "Admin")
+        Dim form As frmBookReturn = OpenReturn(OwerKind.Staff, "Admin")
         Assert.Equal({"U001/1002", "T001/1005"}, FindLoans(form, 2, ""))
         '权限内所有用户中归还工作人员的借阅
         form.lsBook.Items(1).Selected = True
