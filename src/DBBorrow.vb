@@ -27,7 +27,7 @@ Module DBBorrow
     End Sub
 
     '还书：删除该用户对该书的借阅，删除了借阅时将书目状态置回在馆
-    Public Sub RturnBook(ByVal UserID As String, ByVal flag As Integer, ByVal BookID As String)
+    Public Sub ReturnBook(ByVal UserID As String, ByVal flag As Integer, ByVal BookID As String)
         RunSql("delete from tbBorrow where userid=@p0 and bookid=@p1; update tbBook set station='在馆' where bookid=@p1 and changes()>0", UserID, BookID)
     End Sub
 End Module

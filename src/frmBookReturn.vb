@@ -29,8 +29,8 @@ Public Class frmBookReturn
         End If
         ' Column 2 holds the book ID because FieldStr(2) is "bookid"; reordering the columns in
         ' Load breaks this lookup.
-        DBBorrow.RturnBook(strUser, flag, lsBook.Items(index).SubItems(2).Text.Trim)
-        ' The row is removed only after RturnBook returns without throwing.
+        DBBorrow.ReturnBook(strUser, flag, lsBook.Items(index).SubItems(2).Text.Trim)
+        ' The row is removed only after ReturnBook returns without throwing.
         lsBook.Items.RemoveAt(lsBook.SelectedItems(0).Index)
         MsgBox("还书成功！", MsgBoxStyle.Information, "信息")
     End Sub
