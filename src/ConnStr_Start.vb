@@ -9,7 +9,7 @@ Public Enum FindKind
 End Enum
 
 '用户类型：Staff为工作人员，User为读者，与tbUser.kind的值一致
-Public Enum OwerKind
+Public Enum OwnerKind
     Staff = 0
     User = 1
 End Enum
@@ -24,7 +24,7 @@ Module ConnStr_Start
     '图书馆数据库Library.db（SQLite）的连接字符串
     Public ConnStr As String = "Data Source=" & DBFile
     Public Book As New DBBook
-    Public UserKind As OwerKind
+    Public UserKind As OwnerKind
     Public Staff As New UserInfo
     Public User As New UserInfo
 
@@ -41,7 +41,7 @@ Module ConnStr_Start
             Exit Sub
         End If
         UserKind = tb.Rows(0)("kind")
-        If UserKind = OwerKind.Staff Then
+        If UserKind = OwnerKind.Staff Then
             Staff.UserID = UserID
         Else
             User.UserID = UserID

@@ -7,12 +7,12 @@ Module DBBorrow
     ''' </summary>
     Public Function SelectBookBorrow(ByVal UserID As String, ByVal flag As Integer) As DataTable
         Dim WhereStr As String = " where b.userid=@p0"
-        If flag = OwerKind.Staff And UserID = "All" Then
+        If flag = OwnerKind.Staff And UserID = "All" Then
             WhereStr = ""
-        ElseIf flag = OwerKind.Staff And UserID = "AllUser" Then
+        ElseIf flag = OwnerKind.Staff And UserID = "AllUser" Then
             WhereStr = " where u.kind=@p1"
         End If
-        Return RunSql(SelectStr & WhereStr & " order by b.borrowtime", UserID, OwerKind.User)
+        Return RunSql(SelectStr & WhereStr & " order by b.borrowtime", UserID, OwnerKind.User)
     End Function
 
     '借书：记录借阅并将书目状态置为借出，书目不在馆或用户不存在时抛出异常

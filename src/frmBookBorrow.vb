@@ -4,7 +4,7 @@ Public Class frmBookBorrow
         '借阅的书目由frmBookSelect的BorrowBookID和BorrowNum给出
         lbBookID.Text = "书目ID: " & frmBookSelect.BorrowBookID
         lbBookName.Text = "书目名称: " & frmBookSelect.dgviewBook.Rows(frmBookSelect.BorrowNum).Cells("书目名称").Value
-        If ConnStr_Start.UserKind = OwerKind.User Then
+        If ConnStr_Start.UserKind = OwnerKind.User Then
             '读者只能为自己借书
             lbID.Visible = False
             txtUserID.Visible = False
@@ -14,12 +14,12 @@ Public Class frmBookBorrow
     Private Sub btnBorrow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBorrow.Click
         Dim strUser As String = ConnStr_Start.User.UserID
         Dim flag As Integer = ConnStr_Start.UserKind
-        If ConnStr_Start.UserKind = OwerKind.Staff Then
+        If ConnStr_Start.UserKind = OwnerKind.Staff Then
             strUser = ConnStr_Start.Staff.UserID
             '工作人员输入用户ID时为该读者借书
             If Not txtUserID.Text.Trim = "" Then
                 strUser = txtUserID.Text.Trim
-                flag = OwerKind.User
+                flag = OwnerKind.User
             End If
         End If
         Try

@@ -7,11 +7,11 @@ Public Class frmBookReturn
     Private Sub btnReturn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReturn.Click
         Dim strUser As String = UserStr
         Dim flag As Integer = ConnStr_Start.UserKind
-        If ConnStr_Start.UserKind = OwerKind.Staff Then
+        If ConnStr_Start.UserKind = OwnerKind.Staff Then
             If Not txtUserID.Text.Trim = "" Then
                 strUser = txtUserID.Text.Trim
                 ' Staff acting for a typed user ID pass the reader's kind instead of their own.
-                flag = OwerKind.User
+                flag = OwnerKind.User
             End If
         End If
         If lsBook.SelectedItems.Count <= 0 Then
@@ -21,7 +21,7 @@ Public Class frmBookReturn
         Dim index As Integer = lsBook.SelectedItems(0).Index
         ' This text must match the combo box item exactly.
         If cbFindKind.Text.Trim = "权限内所有用户" Then
-            flag = OwerKind.User
+            flag = OwnerKind.User
             ' In the all-users list each row can belong to a different borrower, so the user ID
             ' comes from column 1 of the chosen row and overrides any typed ID.
             strUser = lsBook.Items(index).SubItems(1).Text.Trim
@@ -44,7 +44,7 @@ Public Class frmBookReturn
         Dim str As String = UserStr
         Dim Intflag As Integer = ConnStr_Start.UserKind
         lsBook.Items.Clear()
-        If ConnStr_Start.UserKind = OwerKind.Staff Then
+        If ConnStr_Start.UserKind = OwnerKind.Staff Then
             Select Case cbFindKind.SelectedIndex
                 Case 0
                     ' 本用户 ignores the ID box; clear it so that a return uses the staff member's own ID.
@@ -55,7 +55,7 @@ Public Class frmBookReturn
                         Return
                     End If
                     str = txtUserID.Text.Trim
-                    Intflag = OwerKind.User
+                    Intflag = OwnerKind.User
                 Case 2
                     ' Admin passes "All" and other staff pass "AllUser" to SelectBookBorrow in
                     ' place of a user ID.
@@ -97,7 +97,7 @@ Public Class frmBookReturn
     End Sub
 
     Private Sub frmBookReturn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If ConnStr_Start.UserKind = OwerKind.Staff Then
+        If ConnStr_Start.UserKind = OwnerKind.Staff Then
             ' Staff start in single-user mode; setting this raises SelectedIndexChanged, which
             ' enables the ID box.
             cbFindKind.SelectedIndex = 1

@@ -34,19 +34,19 @@ Public Class FormTests
         Next
     End Sub
 
-    Private Sub SignIn(ByVal kind As OwerKind, ByVal UserID As String)
+    Private Sub SignIn(ByVal kind As OwnerKind, ByVal UserID As String)
         ConnStr_Start.UserKind = kind
-        If kind = OwerKind.Staff Then ConnStr_Start.Staff.UserID = UserID Else ConnStr_Start.User.UserID = UserID
+        If kind = OwnerKind.Staff Then ConnStr_Start.Staff.UserID = UserID Else ConnStr_Start.User.UserID = UserID
         Forms.frmMain.Show()
     End Sub
 
-    Private Function OpenSelect(ByVal kind As OwerKind, ByVal UserID As String) As frmBookSelect
+    Private Function OpenSelect(ByVal kind As OwnerKind, ByVal UserID As String) As frmBookSelect
         SignIn(kind, UserID)
         Forms.frmMain.mnuBookSelect.PerformClick()
         Return Forms.frmBookSelect
     End Function
 
-    Private Function OpenReturn(ByVal kind As OwerKind, ByVal UserID As String) As frmBookReturn
+    Private Function OpenReturn(ByVal kind As OwnerKind, ByVal UserID As String) As frmBookReturn
         SignIn(kind, UserID)
         Forms.frmMain.mnuBookReturn.PerformClick()
         Return Forms.frmBookReturn
@@ -90,7 +90,7 @@ Public Class FormTests
 
     <Fact>
     Public Sub SimpleSearch_ListsBooksWhoseFieldContainsText()
-        Dim form As frmBookSelect = OpenSelect(OwerKind.User, "U001")
+        Dim form As frmBookSelect = OpenSelect(OwnerKind.User, "U001")
         Assert.Equal({"1001", "1006"}, Find(form, "书目名称", "数据库"))
         Assert.Equal({"1005"}, Find(form, "书目名称", "Don't"))
         Find(form, "图书作者", " ")
@@ -99,13 +99,13 @@ Public Class FormTests
 
     <Fact>
     Public Sub AllBooks_ListsEveryBook()
-        Dim form As frmBookSelect = OpenSelect(OwerKind.User, "U001")
+        Dim form As frmBookSelect = OpenSelect(OwnerKind.User, "U001")
         Assert.Equal({"1001", "1002", "1003", "1004", "1005", "1006"}, Find(form, "所有书目", ""))
     End Sub
 
     <Fact>
     Public Sub AdvancedSearch_NarrowsByEveryFilledBox()
-        Dim form As frmBookSelect = OpenSelect(OwerKind.User, "U001")
+        Dim form As frmBookSelect = OpenSelect(OwnerKind.User, "U001")
         form.btnSuperFind.PerformClick()
         form.btnFind.PerformClick()
         Assert.Equal({"您未输入任何查询条件无法进行查询，请输入查询条件"}, Messages)
@@ -120,7 +120,7 @@ Public Class FormTests
 
     <Fact>
     Public Sub Borrow_ForReaderRecordsLoanAndSearchShowsLent()
-        Dim form As frmBookSelect = OpenSelect(OwerKind.Staff, "Admin")
+        Dim form As frmBookSelect = OpenSelect(OwnerKind.Staff, "Admin")
         Find(form, "书目ID", "1003")
         Dim borrowForm As frmBookBorrow = Borrow(form, "1003")
         Assert.False(form.Visible)
@@ -134,7 +134,7 @@ Public Class FormTests
 
     <Fact>
     Public Sub Borrow_RefusesNoRowLentBookAndUnknownUser()
-        Dim form As frmBookSelect = OpenSelect(OwerKind.Staff, "Admin")
+        Dim form As frmBookSelect = OpenSelect(OwnerKind.Staff, "Admin")
         Find(form, "所有书目", "")
         form.dgviewBook.ClearSelection()
         form.btnBorrow.PerformClick()
@@ -152,9 +152,9 @@ Public Class FormTests
 
     <Fact>
     Public Sub FindLoans_ReaderSeesOwnAndStaffFindsSingleUser()
-        Assert.Equal({"U001/1002"}, FindLoans(OpenReturn(OwerKind.User, "U001"), 0, ""))
+        Assert.Equal({"U001/1002"}, FindLoans(OpenReturn(OwnerKind.User, "U001"), 0, ""))
         Forms.frmBookReturn = Nothing
-        Dim form As frmBookReturn = OpenReturn(OwerKind.Staff, "T001")
+        Dim form As frmBookReturn = OpenReturn(OwnerKind.Staff, "T001")
         Assert.Empty(FindLoans(form, 1, ""))
         Assert.Equal({"U001/1002"}, FindLoans(form, 1, "U001"))
         Assert.Equal({"T001/1005"}, FindLoans(form, 0, ""))
@@ -164,7 +164,7 @@ Public Class FormTests
 
     <Fact>
     Public Sub Return_RemovesLoanAndShelvesBook()
-        Dim form As frmBookReturn = OpenReturn(OwerKind.User, "U001")
+        Dim form As frmBookReturn = OpenReturn(OwnerKind.User, "U001")
         FindLoans(form, 0, "")
         form.lsBook.Items(0).Selected = True
         form.btnReturn.PerformClick()
@@ -174,7 +174,7 @@ Public Class FormTests
         form.btnReturn.PerformClick()
         Assert.Equal({"还书成功！", "未选择图书，请选择你要归还的图书"}, Messages)
         Forms.frmBookReturn = Nothing
-        form = OpenReturn(OwerKind.Staff, "T001")
+        form = OpenReturn(OwnerKind.Staff, "T001")
         '查找后改了ID框再归还，没有借阅被删除时书目仍为借出
         FindLoans(form, 1, "T001")
         form.txtUserID.Text = "U002"
@@ -190,9 +190,9 @@ Public Class FormTests
 
     <Fact>
     Public Sub AllUsers_AdminSeesEveryLoanOtherStaffOnlyReaders()
-        Assert.Equal({"U001/1002"}, FindLoans(OpenReturn(OwerKind.Staff, "T001"), 2, ""))
+        Assert.Equal({"U001/1002"}, FindLoans(OpenReturn(OwnerKind.Staff, "T001"), 2, ""))
         Forms.frmBookReturn = Nothing
-        Dim form As frmBookReturn = OpenReturn(OwerKind.Staff, "Admin")
+        Dim form As frmBookReturn = OpenReturn(OwnerKind.Staff, "Admin")
         Assert.Equal({"U001/1002", "T001/1005"}, FindLoans(form, 2, ""))
         '权限内所有用户中归还工作人员的借阅
         form.lsBook.Items(1).Selected = True
