@@ -1,6 +1,6 @@
 Public Class frmBookReturn
     Dim UserStr As String
-    Dim columStr(0 To 5) As String
+    Dim columnStr(0 To 5) As String
     Dim FieldStr(0 To 5) As String
 
     '还书
@@ -81,7 +81,7 @@ Public Class frmBookReturn
             For Each dr As DataRowView In dtv
                 Dim item As Windows.Forms.ListViewItem
 
-                ' FieldStr must keep the same order as columStr, since the return handler reads
+                ' FieldStr must keep the same order as columnStr, since the return handler reads
                 ' subitems 1 and 2 by position.
                 item = New Windows.Forms.ListViewItem(dr(FieldStr(0)).ToString)
                 item.SubItems.Add(dr(FieldStr(1)).ToString)
@@ -115,12 +115,12 @@ Public Class frmBookReturn
 
 
         '添加标题，添加列
-        columStr(0) = "用户姓名"
-        columStr(1) = "用户ID"
-        columStr(2) = "图书ID"
-        columStr(3) = "书籍名称"
-        columStr(4) = "ISBN"
-        columStr(5) = "借阅时间"
+        columnStr(0) = "用户姓名"
+        columnStr(1) = "用户ID"
+        columnStr(2) = "图书ID"
+        columnStr(3) = "书籍名称"
+        columnStr(4) = "ISBN"
+        columnStr(5) = "借阅时间"
         FieldStr(0) = "name"
         FieldStr(1) = "userid"
         FieldStr(2) = "bookid"
@@ -129,7 +129,7 @@ Public Class frmBookReturn
         FieldStr(5) = "borrowtime"
         Dim i As Integer
         For i = 0 To 5
-            lsBook.Columns.Add(columStr(i), 70, Windows.Forms.HorizontalAlignment.Left)
+            lsBook.Columns.Add(columnStr(i), 70, Windows.Forms.HorizontalAlignment.Left)
         Next
         ' Nothing can be returned before a search has filled the list.
         btnReturn.Enabled = False
