@@ -8,7 +8,7 @@ Public Class frmBookSelect
 
     Dim SelectKind As FindKind
     Dim FindText As String
-    Dim BandFlag As Boolean  '确定是否使用BandData函数
+    Dim BindFlag As Boolean  '确定是否使用BindData函数
     Dim SuperFindFlag As Boolean = False  '当用户是高级查找时为真，其它情况为假
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Me.Close()
@@ -21,7 +21,7 @@ Public Class frmBookSelect
 
     Private Sub frmBookSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Cleared so that the first show does not query before any criteria exist.
-        BandFlag = False
+        BindFlag = False
         btnBorrow.Enabled = False
 
         If Not SuperFindFlag Then
@@ -66,10 +66,10 @@ Public Class frmBookSelect
                     SelectKind = FindKind.All
             End Select
         End If
-        BandFlag = True
-        BandData()
+        BindFlag = True
+        BindData()
     End Sub
-    Public Sub BandData()    '这个是窗口用于查找的函数  
+    Public Sub BindData()    '这个是窗口用于查找的函数  
         Dim book As DataTable = ConnStr_Start.Book.SelectBook(SelectKind, FindText)
 
         ' With no rows, the grid keeps its earlier data in normal mode, but Borrow is disabled.
@@ -105,12 +105,12 @@ Public Class frmBookSelect
             .Show()
         End With
         ' Set after hiding, so the search reruns when the form is shown again.
-        BandFlag = True   '让窗口重新返回时自动刷新
+        BindFlag = True   '让窗口重新返回时自动刷新
     End Sub
 
     Private Sub frmBookSelect_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
-        If Me.Visible And BandFlag Then
-            BandData()
+        If Me.Visible And BindFlag Then
+            BindData()
         End If
     End Sub
 
